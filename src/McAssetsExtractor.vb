@@ -103,10 +103,12 @@ Public Class ClsNodeManager
                     Exit Sub
                 Else
                     ' After the last sibling fails to match, the head is appended, and that new
-                    ' node is the last sibling's NextNode.
+                    ' node is the last sibling's NextNode. The loop is left then, so the new
+                    ' node is not visited and given the leaf a second time.
                     If NodeColle.Index = Hierarchy.Count - 1 Then
                         Hierarchy.Add(Head)
                         AddNodes(NodeColle.NextNode.Nodes, FilePath.Remove(0, Head.Length + 1), FileName)
+                        Exit Sub
                     End If
                 End If
             Next

@@ -43,6 +43,19 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
+    Public Sub SiblingFoldersGetOneLeafEach()
+        Dim Main = StartMain(MakeAssets("a/b/c.ogg", "ab01", "a/d/e.ogg", "cd02"))
+        Main.CmbIndexFiles.SelectedIndex = 0
+        Dim Folder = Main.TvExtractFileSelector.Nodes.Cast(Of TreeNode).Single()
+
+        Assert.Equal({"b", "d"}, Folder.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+        Assert.Equal({1, 1}, Folder.Nodes.Cast(Of TreeNode).Select(Function(n) n.Nodes.Count))
+
+        Folder.Checked = True
+        Assert.Equal({"a\b\c.ogg", "a\d\e.ogg"}, AssetFilePaths)
+    End Sub
+
+    <Fact>
     Public Sub CheckingFolderListsItsLeaves()
         Dim Main = StartMain(MakeAssets("minecraft/sounds/a.ogg", "ab01", "minecraft/sounds/b.ogg", "cd02"))
         Main.CmbIndexFiles.SelectedIndex = 0
