@@ -133,6 +133,25 @@ Public Class FrmMainTests
         Assert.Equal({Path.Combine(Root, "assets"), Path.Combine(Root, "out")}, DirectoryLocations)
     End Sub
 
+    <Fact>
+    Public Sub ExtractionCopiesCheckedObjects()
+        Dim Root = MakeAssets("minecraft/sounds/a.ogg", "ab01", "minecraft/lang/b.json", "cd02")
+        Dim Main = StartMain(Root)
+        DirectoryLocations(1) = Path.Combine(Root, "out")
+        Main.CmbIndexFiles.SelectedIndex = 0
+        Main.TvExtractFileSelector.Nodes(0).Checked = True
+
+        ' 抽出後の結果メッセージを閉じてから、抽出ボタンを押す
+        Using Closer As New Timer With {.Interval = 100, .Enabled = True}
+            AddHandler Closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList().ForEach(Sub(f) f.Close())
+            Main.BtnExtraction.PerformClick()
+        End Using
+
+        For Each Asset In {"minecraft/sounds/a.ogg", "minecraft/lang/b.json"}
+            Assert.Equal(Asset, File.ReadAllText(Path.Combine(Root, "out", "1.19", Asset)))
+        Next
+    End Sub
+
     ''' <summary>
     ''' ディレクトリパスのテキストボックスでキーを押す。
     ''' </summary>
