@@ -73,6 +73,9 @@ Public Class FrmEachPartNames
     End Sub
 
     Private Sub LbxControls_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LbxControls.SelectedIndexChanged
+        ' 一覧の初期化等で選択が外れた時(-1)は、何もしない
+        If LbxControls.SelectedIndex < 0 Then Exit Sub
+
         ' 選択されたコントロールを描画する
         Dim CurrentControl As Control
         CurrentControl = SortedControls(LbxControls.SelectedIndex)
@@ -82,7 +85,8 @@ Public Class FrmEachPartNames
         ' ビットマップに描画する
         CurrentControl.DrawToBitmap(Bmp, New Rectangle(0, 0, CurrentControl.Width, CurrentControl.Height))
 
-        ' PictureBoxに作成したビットマップを表示する
+        ' PictureBoxに作成したビットマップを表示する（前のビットマップは破棄する）
+        If PbxUserInterface.Image IsNot Nothing Then PbxUserInterface.Image.Dispose()
         PbxUserInterface.Image = Bmp
         PbxUserInterface.SizeMode = PictureBoxSizeMode.CenterImage
     End Sub

@@ -46,6 +46,8 @@ Public Class FrmFeatureDescriptions
 
     ' 機能説明表示
     Private Sub LbxFeatures_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LbxFeatures.SelectedIndexChanged
+        ' 一覧の初期化等で選択が外れた時(-1)は、何もしない
+        If LbxFeatures.SelectedIndex < 0 Then Exit Sub
         ' The list index maps straight into the array stored by StoreFeatureName.
         TxtDescription.Text = CurrentDescriptions(LbxFeatures.SelectedIndex)
     End Sub

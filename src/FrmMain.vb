@@ -424,6 +424,7 @@ NotExtractable:
                 End Try
             End If
 
+            Dialog.Dispose()
             Exit Sub
         End If
 
@@ -436,6 +437,7 @@ NotExtractable:
 
             TsslCurrentStatus.Text = "警告：エラーによって、抽出を完了できませんでした"
 
+            Dialog.Dispose()
             Exit Sub
         End If
 

@@ -43,6 +43,9 @@ Public Class FrmProgressDlg
         Me.StartPosition = FormStartPosition.CenterParent
         Me.ControlBox = True
         Me.CancelButton = Me.BtnCancelOutput
+        ' 中止ボタンやEscキーで、すぐにダイアログを閉じないようにする
+        ' （閉じるのは、バックグラウンド処理が止まった後の BgwFileExporting_RunWorkerCompleted）
+        Me.BtnCancelOutput.DialogResult = DialogResult.None
 
         ' プログレスバーの非同期処理をGUI部分で管理できるようにする
         Me.LblMessage.Text = ""                                                 ' ラベル「LblMessage」の値を初期化する

@@ -152,6 +152,37 @@ Public Class FrmMainTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub CancelClosesDialogAfterWorkerStops()
+        Dim Root = MakeAssets(Enumerable.Range(10, 10).SelectMany(Function(i) {"a/" & i & ".ogg", "ab" & i}).ToArray())
+        Dim Main = StartMain(Root)
+        DirectoryLocations(1) = Path.Combine(Root, "out")
+        Main.CmbIndexFiles.SelectedIndex = 0
+        Main.TvExtractFileSelector.Nodes(0).Checked = True
+
+        ' 進捗画面が出たら中止を押し、閉じた時にまだ抽出中かを記録する
+        Dim Dialog As FrmProgressDlg = Nothing
+        Dim BusyWhenClosed As Boolean = True
+        Using Closer As New Timer With {.Interval = 100, .Enabled = True}
+            AddHandler Closer.Tick,
+                Sub()
+                    For Each Opened As Form In Application.OpenForms.Cast(Of Form).ToList()
+                        If TypeOf Opened Is FrmProgressDlg AndAlso Dialog Is Nothing Then
+                            Dialog = Opened
+                            AddHandler Dialog.FormClosed, Sub() BusyWhenClosed = Dialog.BackgroundWorker.IsBusy
+                            Dialog.BtnCancelOutput.PerformClick()
+                        ElseIf Opened.GetType().Name = "MessageBoxForm" Then
+                            Opened.Close()
+                        End If
+                    Next
+                End Sub
+            Main.BtnExtraction.PerformClick()
+        End Using
+
+        Assert.False(BusyWhenClosed)
+        Assert.Equal("進行：抽出をキャンセルしました", Main.TsslCurrentStatus.Text)
+    End Sub
+
     ''' <summary>
     ''' ディレクトリパスのテキストボックスでキーを押す。
     ''' </summary>

@@ -20,6 +20,8 @@ Public Class HelpWindowsTests
                 Next
             Next
             Assert.Equal({"操作手順", "機能説明", "各部品名"}, .LbxFeatures.Items.Cast(Of String)())
+            ' 選択が外れても落ちない
+            .LbxFeatures.SelectedIndex = -1
             .Close()
         End With
 
@@ -27,6 +29,7 @@ Public Class HelpWindowsTests
         With Forms.FrmEachPartNames
             Assert.Contains(Main.BtnExtraction.Tag, .LbxControls.Items.Cast(Of Object))
             Assert.NotNull(.PbxUserInterface.Image)
+            .LbxControls.SelectedIndex = -1
             .CmbFormNames.SelectedIndex = 1
             Assert.Contains(Forms.FrmConfig.BtnClose.Tag, .LbxControls.Items.Cast(Of Object))
             .Close()
