@@ -16,7 +16,7 @@ Public Class ClsNodeManager
                     MdlArrayVariable.AssetFilePaths.Add(.FullPath)
                     MdlArrayVariable.AssetFileNames.Add(.Name)
                 ElseIf LstIdx >= 0 Then
-                    MdlArrayVariable.AssetFilePaths.Remove(MdlArrayVariable.AssetFilePaths.Item(LstIdx))
+                    MdlArrayVariable.AssetFilePaths.RemoveAt(LstIdx)
                     MdlArrayVariable.AssetFileNames.RemoveAt(LstIdx)
                 End If
             Else
@@ -42,10 +42,7 @@ Public Class ClsNodeManager
             For Each Chld As TreeNode In .Nodes
                 If Chld.Checked = False Then
                     '子にチェックなしが1つでも存在した時点で親にもチェックなしを設定
-                    If .Checked Then
-                        .Checked = False
-                        Exit For
-                    End If
+                    If .Checked Then .Checked = False
                     Exit For
                 End If
                 ' Reaching the last child means every child was checked, so the parent becomes
@@ -71,7 +68,6 @@ Public Class ClsNodeManager
         If MdlCurrentData.JsonData("objects") IsNot Nothing Then
             '全体
             For Each obj As Object In MdlCurrentData.JsonData("objects") 'Objects部分全てを繰り返し
-                obj.Name
                 '階層
                 For Each hash As Object In obj
                     ' Index paths use "/", but FullPath joins nodes with "\"; "a/b/c.ogg" becomes
@@ -97,17 +93,17 @@ Public Class ClsNodeManager
                 If .Count = 0 Then .Add(Head)
             End With
 
-            For Each NodeColle As TreeNode In Hierarchy
-                If NodeColle.Text = Head Then
-                    AddNodes(NodeColle.Nodes, FilePath.Remove(0, Head.Length + 1), FileName)
+            For Each Sibling As TreeNode In Hierarchy
+                If Sibling.Text = Head Then
+                    AddNodes(Sibling.Nodes, FilePath.Remove(0, Head.Length + 1), FileName)
                     Exit Sub
                 Else
                     ' After the last sibling fails to match, the head is appended, and that new
                     ' node is the last sibling's NextNode. The loop is left then, so the new
                     ' node is not visited and given the leaf a second time.
-                    If NodeColle.Index = Hierarchy.Count - 1 Then
+                    If Sibling.Index = Hierarchy.Count - 1 Then
                         Hierarchy.Add(Head)
-                        AddNodes(NodeColle.NextNode.Nodes, FilePath.Remove(0, Head.Length + 1), FileName)
+                        AddNodes(Sibling.NextNode.Nodes, FilePath.Remove(0, Head.Length + 1), FileName)
                         Exit Sub
                     End If
                 End If
