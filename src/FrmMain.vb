@@ -220,7 +220,7 @@ NotExtractable:
     '''<summary>
     '''現在のステータスが変更された時の処理
     '''</summary>
-    Private Sub TsslCurrentStatus_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TsslCurrentStatus.TextChanged
+    Private Sub TsslCurrentStatus_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TsslCurrentStatus.TextChanged
 
         With TsslCurrentStatus
 
@@ -378,8 +378,7 @@ NotExtractable:
                 ' Directory.GetFiles is not recursive, so subfolders and their files survive the
                 ' cleanup. The first failed delete ends the loop silently, and the remaining files
                 ' stay.
-                Dim Files() As String = Directory.GetFiles(DirectoryLocations(1) & "\" & OutputFolderName)
-                For Each File As String In Files
+                For Each File As String In Directory.GetFiles(DirectoryLocations(1) & "\" & OutputFolderName)
                     System.IO.File.Delete(File)
                 Next
 
@@ -430,8 +429,7 @@ NotExtractable:
 
         'エラー発生の場合の処理
         If DialogResult = DialogResult.Abort Then
-            Dim er As Exception = Dialog.Error
-            MessageBox.Show("エラー: " & er.Message)
+            MessageBox.Show("エラー: " & Dialog.Error.Message)
 
             '---------- ステータス表示 ----------
 
@@ -444,8 +442,7 @@ NotExtractable:
         '作業が完了した場合の処理
         If DialogResult = DialogResult.OK Then
             ' This is the message string that the worker stored in e.Result.
-            Dim res As String = CStr(Dialog.Result)
-            MessageBox.Show("結果: " & res.ToString())
+            MessageBox.Show("結果: " & CStr(Dialog.Result))
         End If
 
         Dialog.Dispose()
