@@ -1,7 +1,6 @@
 Imports System.ComponentModel
 
 Public Class FrmEachPartNames
-    Dim CurrentDescriptions As String()
     Public SortedControls As New List(Of Control)()
 
     Private Sub FrmEachPartNames_Load(sender As Object, e As EventArgs) Handles Me.Load
