@@ -25,7 +25,7 @@ Public Class FrmFeatureDescriptions
             Case 0
                 StoreFeatureName(ExtractionFeaturesNames, ExtractionFeatureDescriptions)
             Case 1
-                StoreFeatureName(ConfigFeaturesNames, ConfigFeatureDescreptions)
+                StoreFeatureName(ConfigFeaturesNames, ConfigFeatureDescriptions)
             Case 2
                 StoreFeatureName(OtherFeaturesNames, OtherFeatureDescriptions)
         End Select

@@ -43,7 +43,7 @@ Public Module MdlConstants
         "キャンセル"
     }
 
-    Public ReadOnly ConfigFeatureDescreptions As String() = {
+    Public ReadOnly ConfigFeatureDescriptions As String() = {
         "終了時に、アセットと出力先のディレクトリパスを保存します。",
         "抽出の前に、出力先のバージョン名のフォルダにあるファイルを削除します。",
         "抽出を中止した時に、出力先のバージョン名のフォルダを削除します。",
